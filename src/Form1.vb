@@ -4,6 +4,8 @@ Public Class Form1
 
     ' The record that Form4 shows and deletes.
     Public id As Integer
+    ' The photo chosen for the next Incluir; none while FileName is empty.
+    Friend d As New OpenFileDialog
 
     Const conexao As String = "Data Source=c:\dados\Lanvevio.db;Version=3;New=True;Compress=True;"
 
@@ -45,7 +47,42 @@ Public Class Form1
         id = 0
         If lstRegistros.SelectedItems.Count > 0 Then id = lstRegistros.SelectedItems(0).Text
 
-        Form4.ShowDialog()
+        ' A new Form4 each time: one shown before would keep the fields of its last record.
+        Using frm As New Form4
+            frm.ShowDialog()
+        End Using
+        listaregistros()
+
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+
+        If d.ShowDialog() = DialogResult.OK Then picFoto.Image = Image.FromFile(d.FileName)
+
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+
+        Dim conn As New SQLiteConnection(conexao)
+        conn.Open()
+        Dim cmd As SQLiteCommand = conn.CreateCommand()
+        cmd.CommandText = "INSERT INTO cadastro (nome, idade, foto) VALUES (@nome, @idade, @image)"
+        cmd.Parameters.AddWithValue("@nome", txtNome.Text)
+        cmd.Parameters.AddWithValue("@idade", txtIdade.Text)
+        If d.FileName = "" Then
+            cmd.Parameters.AddWithValue("@image", DBNull.Value)
+        Else
+            cmd.Parameters.Add(Funcoes.ImageToBlob(txtNome.Text, d.FileName))
+        End If
+        cmd.ExecuteNonQuery()
+        cmd.Dispose()
+        conn.Close()
+
+        ' The next record starts with empty fields and no photo.
+        txtNome.Text = ""
+        txtIdade.Text = ""
+        picFoto.Image = Nothing
+        d.FileName = ""
         listaregistros()
 
     End Sub
