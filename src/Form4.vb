@@ -44,6 +44,7 @@ Public Class Form4
 
         End While
 
+        sqlreader.Close()
         cmd.Dispose()
         conn.Close()
 

@@ -12,7 +12,7 @@ Public Class Funcoes
         Dim pData() As Byte = CType(blob, Byte())
         mStream.Write(pData, 0, Convert.ToInt32(pData.Length))
         Dim bm As Bitmap = New Bitmap(mStream, False)
-        mStream.Dispose()
+        ' mStream stays open: the Bitmap reads from it for as long as the Bitmap lives.
         Return bm
     End Function
 
