@@ -10,10 +10,9 @@ Public Class Funcoes
     Shared Function BlobToImage(ByVal blob As Object)
         Dim mStream As New MemoryStream()
         Dim pData() As Byte = CType(blob, Byte())
-        mStream.Write(pData, 0, Convert.ToInt32(pData.Length))
-        Dim bm As Bitmap = New Bitmap(mStream, False)
+        mStream.Write(pData, 0, pData.Length)
         ' mStream stays open: the Bitmap reads from it for as long as the Bitmap lives.
-        Return bm
+        Return New Bitmap(mStream, False)
     End Function
 
     ''' <summary>
