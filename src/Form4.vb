@@ -39,7 +39,7 @@ Public Class Form4
             If sqlreader("foto").Equals(System.DBNull.Value) Then
                 picFoto.Image = Nothing
             Else
-                picFoto.Image = CType(Funcoes.BlobToImage(sqlreader("foto")), System.Drawing.Image)
+                picFoto.Image = Funcoes.BlobToImage(sqlreader("foto"))
             End If
 
         End While
